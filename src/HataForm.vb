@@ -1,0 +1,2 @@
+Public Class HataForm
+End Class
