@@ -53,7 +53,7 @@ Namespace XtraBars
         Public Overrides Sub EndInit()
             For Each b In Bars
                 Dim strip As ToolStrip = If(b Is StatusBar, New StatusStrip(), New ToolStrip())
-                strip.Dock = DockStyle.Fill
+                strip.Dock = DockStyle.Top
                 For Each link In b.LinksPersistInfo.Where(Function(l) l.Item.Visibility <> BarItemVisibility.Never)
                     link.Item.AddTo(strip.Items)
                 Next

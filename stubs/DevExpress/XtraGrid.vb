@@ -19,9 +19,10 @@ Namespace XtraGrid
             RowHeadersVisible = False
         End Sub
 
-        Protected Overrides Sub OnCurrentCellDirtyStateChanged(e As EventArgs)
-            MyBase.OnCurrentCellDirtyStateChanged(e)
-            If IsCurrentCellDirty Then MainView.OnUserEdit(CurrentCell)
+        ''' <summary>A click on a check box is an edit; the new value is already in the cell's editor.</summary>
+        Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
+            MyBase.OnCellContentClick(e)
+            If TypeOf Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then MainView.OnUserEdit(CurrentCell)
         End Sub
 
         Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
