@@ -22,7 +22,7 @@ Namespace XtraGrid
         ''' <summary>A click on a check box is an edit; the new value is already in the cell's editor.</summary>
         Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
             MyBase.OnCellContentClick(e)
-            If TypeOf Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then MainView.OnUserEdit(CurrentCell)
+            If e.RowIndex >= 0 AndAlso TypeOf Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then MainView.OnUserEdit(CurrentCell)
         End Sub
 
         Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
