@@ -162,7 +162,7 @@ Namespace XtraGrid.Views.Grid
         Friend Sub OnUserEdit(cell As DataGridViewCell)
             Dim e As New CellValueChangedEventArgs(cell.RowIndex, Columns.First(Function(c) c.FieldName = cell.OwningColumn.Name), cell.EditedFormattedValue)
             RaiseEvent CellValueChanging(Me, e)
-            GridControl.EndEdit()
+            CloseEditor()
             SetRowCellValue(e.RowHandle, e.Column.FieldName, e.Value)
         End Sub
 
