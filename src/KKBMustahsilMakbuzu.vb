@@ -45,9 +45,10 @@ Public Class KKBMustahsilMakbuzu
             KBBSettings.DiaSunucu)
         ' Baglan returns "ok" on success. Any other text is the message to show.
         If baglan = "ok" Then
-            Me.Text = Me.Text & " (Dia Bağlantısı Yapıldı)"
+            Me.Text = Me.Text.Replace(" (Dia Bağlantısı Yapıldı)", "") & " (Dia Bağlantısı Yapıldı)"
             firmayukle()
         Else
+            progresspanel.Visible = False
             MessageBox.Show("DiaMesaj-->" & baglan)
         End If
     End Sub
@@ -237,6 +238,7 @@ Public Class KKBMustahsilMakbuzu
         Dim frm As New KBBAyarlar
 
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub BarLargeButtonItem3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) _
@@ -317,6 +319,10 @@ Public Class KKBMustahsilMakbuzu
 
     Private Sub BarLargeButtonItem5_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles _
         BarLargeButtonItem5.ItemClick
+        If _reader Is Nothing Then
+            XtraMessageBox.Show("Önce Excel dosyası okunmalıdır.", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Me.Cursor = Cursors.WaitCursor
         Dim hata As String = ""
         ' The transfer time comes from the toolbar date, which Load sets to the current time. An

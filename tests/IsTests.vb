@@ -89,6 +89,7 @@ Public Class IsTests
                 CType(pencere, KBBAyarlar).txtStokKodu.Text = "SUT001"
                 CType(pencere, KBBAyarlar).btnKaydet.PerformClick()
             End Sub)
+        Assert.Equal({"Önce Excel dosyası okunmalıdır."}, Diyaloglar(Sub() Tikla(form, "Dia'ya Gönder")))
         ExcelOku(form, "sutTesvik.xls")
         form.GridView1.SetRowCellValue(0, "Aktar", True)
         form.GridView1.SetRowCellValue(3, "Aktar", True)
@@ -121,7 +122,7 @@ Public Class IsTests
         Dim form = Global.AlsaTia.My.MyProject.Forms.KKBMustahsilMakbuzu
         Dim mesajlar = Diyaloglar(Sub()
                                       form.Show()
-                                      Bekle(Function() form.progresspanel.Visible)
+                                      Bekle(Function() Not form.Timer1.Enabled)
                                   End Sub)
         Diyaloglar(Sub() Tikla(form, "Dia Bağlantı Ayarları"), cevap:=
             Sub(pencere)
